@@ -22,6 +22,7 @@ Public Class frmMain
         Dim img As Image = Clipboard.GetImage
         txtBaseW.Value = img.Width
         txtBaseH.Value = img.Height
+        img.Dispose()
     End Sub
 
     Private Sub mniFromDesktop_Click(sender As Object, e As EventArgs) Handles mniFromDesktop.Click
@@ -120,7 +121,7 @@ Public Class frmMain
     Private Sub CalcSize()
         Dim bW As Integer = txtBaseW.Value
         Dim bH As Integer = txtBaseH.Value
-        Dim r_int As Integer
+        Dim r_int As Long
         Dim r_str As String
 
         If IsNothing(txtResultW.Value) Then
@@ -168,7 +169,7 @@ Public Class frmMain
 
     End Sub
 
-    Private Function IsDivisible(ByVal A As Integer, ByVal B As Integer) As Boolean
+    Private Function IsDivisible(ByVal A As Long, ByVal B As Integer) As Boolean
         Return (A Mod B = 0)
     End Function
 End Class

@@ -69,6 +69,8 @@ Public Class FrmMainTests
     <InlineData("16", "9", "", "100", "178", "100", "端数あり", "")>
     <InlineData("1", "10", "99999", "", "99999", "", "", "桁数オーバー")>
     <InlineData("16", "9", "1920", "5", "1920", "1080", "", "")>
+    <InlineData("50000", "1", "", "50000", "", "50000", "桁数オーバー", "")>
+    <InlineData("50000", "50000", "50000", "", "50000", "50000", "", "")>
     Public Sub SizeFromOneSideRules(baseW As String, baseH As String, resultW As String, resultH As String,
                                     expectedW As String, expectedH As String, warnW As String, warnH As String)
         Using f = ShowMain()
