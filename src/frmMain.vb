@@ -151,9 +151,9 @@ Public Class frmMain
             r_int = txtResultW.Value
 
             Dim rtn As Double = Math.Round((r_int * bH) / bW)
-            Dim r_str2 As String = rtn.ToString
+            r_str = rtn.ToString
 
-            If r_str2.Length > txtResultH.MaxLength Then
+            If r_str.Length > txtResultH.MaxLength Then
                 lblWarnH.Text = "桁数オーバー"
                 txtResultH.Text = String.Empty
                 Exit Sub
@@ -163,7 +163,7 @@ Public Class frmMain
                 lblWarnH.Text = "端数あり"
             End If
 
-            txtResultH.Text = r_str2
+            txtResultH.Text = r_str
 
         End If
 
