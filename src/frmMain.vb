@@ -105,10 +105,8 @@ Public Class frmMain
         ' 1920×1080 reduces to 16×9.
         Do
             If IsDivisible(f_w, divideNum) AndAlso IsDivisible(f_h, divideNum) Then
-                ' Both sides divide exactly here, so putting the Double quotient into an Integer
-                ' loses nothing.
-                f_w = f_w / divideNum
-                f_h = f_h / divideNum
+                f_w = f_w \ divideNum
+                f_h = f_h \ divideNum
             Else
                 divideNum = divideNum + 1
             End If
